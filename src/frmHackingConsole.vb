@@ -31,10 +31,10 @@ Public Class frmHackingConsole
     'data in a temp log for later storage
     Private Sub txtIO_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtIO.TextChanged
         ' MaxLength is not set in the designer, so this is the TextBox default of 32767
-        ' characters; at that length the console text is moved to the temp log with a timestamp,
-        ' then cleared. Clearing fires TextChanged again, but at length 0 the test fails, so it
-        ' does not repeat.
-        If txtIO.TextLength = txtIO.MaxLength Then
+        ' characters; at or past that length (under Mono AppendText does not stop at MaxLength)
+        ' the console text is moved to the temp log with a timestamp, then cleared. Clearing fires
+        ' TextChanged again, but at length 0 the test fails, so it does not repeat.
+        If txtIO.TextLength >= txtIO.MaxLength Then
             ' Opens in append mode, so earlier log lines are kept. The relative path points to the
             ' current working directory, and the file is created if it is missing.
             Dim logWriter As New System.IO.StreamWriter("templog.thl", True)
@@ -213,7 +213,7 @@ Public Class frmHackingConsole
             LocalScan()
             portscanned = True
         End If
-        If txtSend.Text = "?get.my_info" Then
+        If txtSend.Text = "!run.self_check" Or txtSend.Text = "?get.my_info" Then
             SelfCheck()
         End If
         ' Each access key must match the one LocalScan prints character for character, or typing
@@ -272,53 +272,60 @@ Public Class frmHackingConsole
         txtIO.AppendText(vbCrLf & "Linked Port Controlled ID: " & linkedportid)
         txtIO.AppendText(vbCrLf & "Linked Port Ref ID: ALPHA")
         txtIO.AppendText(vbCrLf & "Linked IP: NULL_REF")
+        Dim report As String = "Current IP: ***.***.*.***" & vbCrLf & "User Port Controlled ID: " & userportid & vbCrLf & "User Port Ref ID: LOCAL.TEMP" & vbCrLf & "Linked Port Controlled ID: " & linkedportid & vbCrLf & "Linked Port Ref ID: ALPHA" & vbCrLf & "Linked IP: NULL_REF"
+        txtSystemCheckResults.Text = report
         Dim logWriter As New System.IO.StreamWriter("templog.thl", True)
-        logWriter.WriteLine("Current IP: ***.***.*.***" & vbCrLf & "User Port Controlled ID: " & userportid & vbCrLf & "User Port Ref ID: LOCAL.TEMP" & vbCrLf & "Linked Port Controlled ID: " & linkedportid & vbCrLf & "Linked Port Ref ID: ALPHA" & vbCrLf & "Linked IP: NULL_REF")
+        logWriter.WriteLine(report)
         logWriter.Close()
     End Sub
 
-    'initializes the first of the port hacking windows
-    Private Sub HackPort1(ByVal sender As Object, ByVal e As System.EventArgs)
+    'opens a port hacking window and logs the access to the given port
+    Private Sub HackPort(ByVal portkey As String)
         ' A new window is created on each use of the command, so repeating the command opens
         ' another window.
         Dim p As New frmPort1
         p.Show()
         p.BringToFront()
-        port1read = True
         ' Written to the file as well, so it survives the next Logger tick.
-        txtLog.AppendText(vbCrLf & vbCrLf & "Port: 4465436-445917-984 accessed at " & Date.Now & vbCrLf & "Hacking Commenced At Port: 4465436-445917-984" & vbCrLf & "Access To Port Granted")
+        txtLog.AppendText(vbCrLf & vbCrLf & "Port: " & portkey & " accessed at " & Date.Now & vbCrLf & "Hacking Commenced At Port: " & portkey & vbCrLf & "Access To Port Granted")
         Dim logWriter As New System.IO.StreamWriter("templog.thl", True)
-        logWriter.WriteLine(vbCrLf & "Port: 4465436-445917-984 accessed at " & Date.Now & vbCrLf & "Hacking Commenced At Port: 4465436-445917-984" & vbCrLf & "Access To Port Granted")
+        logWriter.WriteLine(vbCrLf & "Port: " & portkey & " accessed at " & Date.Now & vbCrLf & "Hacking Commenced At Port: " & portkey & vbCrLf & "Access To Port Granted")
         logWriter.Close()
+    End Sub
+
+    'initializes the first of the port hacking windows
+    Private Sub HackPort1(ByVal sender As Object, ByVal e As System.EventArgs)
+        HackPort("4465436-445917-984")
+        port1read = True
     End Sub
 
     'declarations for port hacking windows
     Private Sub HackPort2()
-
+        HackPort("8433575-951456-365")
     End Sub
 
     Private Sub HackPort3()
-
+        HackPort("8521156-657894-876")
     End Sub
 
     Private Sub HackPort4()
-
+        HackPort("6745891-852354-951")
     End Sub
 
     Private Sub HackPort5()
-
+        HackPort("4351836-855317-873")
     End Sub
 
     Private Sub HackPort6()
-
+        HackPort("3215989-798731-361")
     End Sub
 
     Private Sub HackPort7()
-
+        HackPort("9513575-654852-917")
     End Sub
 
     Private Sub HackPort8()
-
+        HackPort("3659512687-35412698547-3215G")
     End Sub
 
 #Region "Menu Handles"

@@ -92,15 +92,51 @@ Public Class ConsoleTests
         Next
     End Sub
 
-    <Fact>
-    Public Sub AccessOpensAPortWindowAndLogsTheAccess()
-        Send("!access." & PortKeys(0))
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1)>
+    <InlineData(2)>
+    <InlineData(3)>
+    <InlineData(4)>
+    <InlineData(5)>
+    <InlineData(6)>
+    <InlineData(7)>
+    Public Sub AccessOpensAPortWindowAndLogsTheAccess(port As Integer)
+        Send("!access." & PortKeys(port))
         Assert.Single(Application.OpenForms.OfType(Of frmPort1))
         Pump(600)
-        For Each line In {"Port: " & PortKeys(0) & " accessed at ", "Hacking Commenced At Port: " & PortKeys(0), "Access To Port Granted"}
+        For Each line In {"Port: " & PortKeys(port) & " accessed at ", "Hacking Commenced At Port: " & PortKeys(port), "Access To Port Granted"}
             Assert.Contains(line, Box("txtLog").Text)
             Assert.Contains(line, Log())
         Next
+    End Sub
+
+    <Fact>
+    Public Sub BothSelfCheckCommandsReportToConsoleLogAndCheckTab()
+        WaitReady()
+        Dim userPort = Box("txtIO").Lines.Single(Function(l) l.StartsWith("User Port Controlled ID: "))
+        For Each typed In {"!run.self_check", "?get.my_info"}
+            Dim before = Box("txtIO").TextLength
+            IO.File.Delete("templog.thl")
+            Box("txtSystemCheckResults").Text = ""
+            Send(typed)
+            For Each line In {"Current IP: ***.***.*.***", userPort, "User Port Ref ID: LOCAL.TEMP", "Linked Port Controlled ID: ", "Linked Port Ref ID: ALPHA", "Linked IP: NULL_REF"}
+                Assert.Contains(line, Box("txtIO").Text.Substring(before))
+                Assert.Contains(line, Log())
+                Assert.Contains(line, Box("txtSystemCheckResults").Text)
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub FullConsoleMovesToTheLogWithATimeStamp()
+        WaitReady()
+        Dim filler = String.Join(vbCrLf, Enumerable.Repeat(New String("x"c, 78), 210))
+        Box("txtIO").AppendText(filler)
+        Box("txtIO").AppendText(filler)
+        Assert.Equal("", Box("txtIO").Text)
+        Assert.Matches("\d\d( [AP]M)?Preparing Data\.\.\.", Log())
+        Assert.Contains("- System Ready -" & vbCrLf & filler & filler, Log())
     End Sub
 
     <Theory>
