@@ -424,7 +424,7 @@ Partial Class frmHackingConsole
         Me.Controls.Add(Me.TabControl)
         Me.Controls.Add(Me.txtSend)
         Me.Controls.Add(Me.btnSend)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximumSize = New System.Drawing.Size(674, 328)
         Me.Menu = Me.MainMenu1
         Me.Name = "frmHackingConsole"

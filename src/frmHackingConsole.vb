@@ -294,7 +294,7 @@ Public Class frmHackingConsole
     End Sub
 
     'initializes the first of the port hacking windows
-    Private Sub HackPort1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HackPort1(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHackingWindow.Click
         HackPort("4465436-445917-984")
         port1read = True
     End Sub
@@ -372,6 +372,38 @@ Public Class frmHackingConsole
         If System.IO.File.Exists("templog.thl") = True Then DeleteTemps.Delete()
         logWriter.Close()
         Me.Close()
+    End Sub
+
+    'the command items run their typed command through the input box
+    Private Sub mnuRunProgramCheck_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuRunProgramCheck.Click
+        txtSend.Text = "!run.self_check"
+        btnSend.PerformClick()
+    End Sub
+
+    Private Sub mnuLocalPortScan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuLocalPortScan.Click
+        txtSend.Text = "!run.local_port_scan"
+        btnSend.PerformClick()
+    End Sub
+
+    'starts the access command for the user to add the port key and send
+    Private Sub mnuRunHackingWindow_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuRunHackingWindow.Click
+        txtSend.Text = "!access."
+        txtSend.Focus()
+        txtSend.SelectionStart = txtSend.TextLength
+    End Sub
+
+    Private Sub mnuAddToNotes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAddToNotes.Click
+        txtResults.AppendText(vbCrLf & txtIO.Text)
+    End Sub
+
+    Private Sub mnuClearOutput_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuClearOutput.Click
+        txtIO.Text = ""
+    End Sub
+
+    'prints the main help file, which the build copies beside the program
+    Private Sub mnuHelpFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelpFile.Click
+        Dim helpFile As String = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(New Uri(GetType(frmHackingConsole).Assembly.CodeBase).LocalPath), "MainHelpFile.txt")
+        txtIO.AppendText(vbCrLf & System.IO.File.ReadAllText(helpFile) & vbCrLf)
     End Sub
 #End Region
 

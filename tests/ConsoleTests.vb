@@ -186,6 +186,7 @@ Public Class ConsoleTests
     <Fact>
     Public Sub MinimizeMinimizesTheWindow()
         Click("Minimize")
+        Pump(2000, Function() form.WindowState = FormWindowState.Minimized)
         Assert.Equal(FormWindowState.Minimized, form.WindowState)
     End Sub
 
@@ -196,6 +197,58 @@ Public Class ConsoleTests
         Assert.Equal(logText, IO.File.ReadAllText("HackingLog.txt"))
         Assert.False(IO.File.Exists("templog.thl"))
         Assert.True(form.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub OpenHackingWindowAccessesTheFirstPort()
+        Click("Open Hacking Window")
+        Assert.Single(Application.OpenForms.OfType(Of frmPort1))
+        Assert.Contains("Hacking Commenced At Port: " & PortKeys(0), Log())
+    End Sub
+
+    <Theory>
+    <InlineData("Run Program Check (!run.self_check)", "!run.self_check", "Linked IP: NULL_REF")>
+    <InlineData("Run Local Port Scan (!run.local_port_scan)", "!run.local_port_scan", "3659512687-35412698547-3215G")>
+    Public Sub CommandItemsDoWhatTypingTheirCommandDoes(item As String, typed As String, shows As String)
+        Tabs.SelectedIndex = 2
+        Dim before = Box("txtIO").TextLength
+        Click(item)
+        Assert.StartsWith(vbCrLf & typed & vbCrLf, Box("txtIO").Text.Substring(before))
+        Assert.Contains(shows, Box("txtIO").Text.Substring(before))
+        Assert.Contains(typed & vbCrLf, Log())
+        Assert.Equal(0, Tabs.SelectedIndex)
+        Assert.Equal("", Box("txtSend").Text)
+    End Sub
+
+    <Fact>
+    Public Sub RunNewHackingWindowStartsTheAccessCommand()
+        Box("txtIO").Focus()
+        Click("Run New Hacking Window (!access.[insert port number here])")
+        Assert.Equal("!access.", Box("txtSend").Text)
+        Assert.Same(Box("txtSend"), form.ActiveControl)
+        Assert.Equal(8, Box("txtSend").SelectionStart)
+        Box("txtSend").SelectedText = PortKeys(2)
+        CType(form.Controls.Find("btnSend", True)(0), Button).PerformClick()
+        Assert.Single(Application.OpenForms.OfType(Of frmPort1))
+    End Sub
+
+    <Fact>
+    Public Sub AddOutputToNotesAppendsTheConsole()
+        Click("Add Output to Notes")
+        Assert.Equal("Processing..." & vbCrLf & Box("txtIO").Text, Box("txtResults").Text)
+    End Sub
+
+    <Fact>
+    Public Sub ClearOutputClearsTheConsole()
+        Click("Clear Output")
+        Assert.Equal("", Box("txtIO").Text)
+    End Sub
+
+    <Fact>
+    Public Sub HelpFilePrintsIntoTheConsole()
+        Click("View Main Help File")
+        Assert.Contains("- Main Help File -", Box("txtIO").Text)
+        Assert.Contains("!close, !terminate or !end", Box("txtIO").Text)
     End Sub
 
 End Class
