@@ -149,6 +149,7 @@ Public Class frmHackingConsole
     'shows the config check
     Private Sub Timer7_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer7.Tick
         txtIO.AppendText(vbCrLf & "Checking Config...")
+        txtIO.AppendText(vbCrLf & setting1)
         txtIO.AppendText(vbCrLf & setting2)
         txtIO.AppendText(vbCrLf & setting3)
         txtIO.AppendText(vbCrLf & setting4)
@@ -157,7 +158,7 @@ Public Class frmHackingConsole
         txtIO.AppendText(vbCrLf & setting7)
         txtIO.AppendText(vbCrLf & "Check Complete")
         Dim logWriter As New System.IO.StreamWriter("templog.thl", True)
-        logWriter.WriteLine("Checking Config..." & vbCrLf & setting2 & vbCrLf & setting3 & vbCrLf & setting4 & vbCrLf & setting5 & vbCrLf & setting6 & vbCrLf & setting7 & vbCrLf & "Check Complete")
+        logWriter.WriteLine("Checking Config..." & vbCrLf & setting1 & vbCrLf & setting2 & vbCrLf & setting3 & vbCrLf & setting4 & vbCrLf & setting5 & vbCrLf & setting6 & vbCrLf & setting7 & vbCrLf & "Check Complete")
         logWriter.Close()
         Timer7.Enabled = False
         Timer8.Enabled = True

@@ -65,7 +65,7 @@ Public Class ConsoleTests
         WaitReady()
         Dim console = Box("txtIO").Text
         Assert.EndsWith("- System Ready -" & vbCrLf, console)
-        For Each stepText In {"Preparing Data...", "Current IP: ", "User Port Controlled ID: ", "User Port Ref ID: LOCAL.TEMP", "Linked Port Controlled ID: ", "Linked Port Ref ID: ALPHA", "Linked IP: NULL_REF", "Checking Config...", "HKEY_CURRENT_USER", "Check Complete", "Accessing temp data store...", "Hiding local out...", "- System Ready -"}
+        For Each stepText In {"Preparing Data...", "Current IP: ", "User Port Controlled ID: ", "User Port Ref ID: LOCAL.TEMP", "Linked Port Controlled ID: ", "Linked Port Ref ID: ALPHA", "Linked IP: NULL_REF", "Checking Config...", "HKEY_CLASSES_ROOT", "HKEY_CURRENT_USER", "Check Complete", "Accessing temp data store...", "Hiding local out...", "- System Ready -"}
             Assert.Contains(stepText, console)
             Assert.Contains(stepText, Log())
         Next
